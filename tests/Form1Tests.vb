@@ -12,7 +12,8 @@ Public Class Form1Tests
     Dim dir As String
 
     <SetUp> Sub Start()
-        dir = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        ' The code's "\pic" and "\sound" folders land beside the working directory, so it gets a folder of its own.
+        dir = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName(), "run")
         IO.Directory.CreateDirectory(dir)
         IO.Directory.SetCurrentDirectory(dir)
         f = New Form1
@@ -21,6 +22,8 @@ Public Class Form1Tests
 
     <TearDown> Sub Finish()
         f.Dispose()
+        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
+        IO.Directory.Delete(IO.Path.GetDirectoryName(dir), True)
     End Sub
 
     Function C(name As String) As Control
@@ -122,8 +125,9 @@ Public Class Form1Tests
                 Dim m = Split(marks(index))
                 For k = 0 To m.Length - 2 Step 2
                     Dim at = Array.IndexOf(route, m(k))
-                    If index = 6 Then clFirst.Add(Array.IndexOf(route, "CL") < at)
-                    If index <> 6 OrElse Array.IndexOf(route, "CL") < at Then route(at) &= m(k + 1)
+                    Dim marked = index <> 6 OrElse Array.IndexOf(route, "CL") < at
+                    If index = 6 Then clFirst.Add(marked)
+                    If marked Then route(at) &= m(k + 1)
                 Next
                 If index = 7 Then route(4) &= "(RJ)"
                 If index = 8 Then route(3) &= "(RJ)"
