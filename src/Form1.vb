@@ -470,7 +470,9 @@ Public Class Form1
         '############## PicageBox1に画像
         fpath = CurDir & picfolder & path    'ファイルフルパス
         If System.IO.File.Exists(fpath) Then
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(fpath)  '← 画像を読み込む
+            If oldImage IsNot Nothing Then oldImage.Dispose() '前の画像を解放
         End If
 
     End Sub
