@@ -116,7 +116,7 @@ Public Class Form1
         Dim i As Byte
 
         ' These are eight slots in play order; the six-stage branch fills only slots 0 to 5.
-        Dim ccc(7) As String
+        Dim ボス順(7) As String
         Dim hito_flg As Byte
 
         hito_flg = ComboBox1.SelectedIndex
@@ -177,33 +177,33 @@ Public Class Form1
 
             'bの配列番号取得
             x = Label1.Text
-            ccc(x - 1) = ボス名(0)
+            ボス順(x - 1) = ボス名(0)
             x = Label2.Text
-            ccc(x - 1) = ボス名(1)
+            ボス順(x - 1) = ボス名(1)
             x = Label3.Text
-            ccc(x - 1) = ボス名(2)
+            ボス順(x - 1) = ボス名(2)
             x = Label4.Text
-            ccc(x - 1) = ボス名(3)
+            ボス順(x - 1) = ボス名(3)
             x = Label5.Text
-            ccc(x - 1) = ボス名(4)
+            ボス順(x - 1) = ボス名(4)
             x = Label6.Text
-            ccc(x - 1) = ボス名(5)
+            ボス順(x - 1) = ボス名(5)
             x = Label7.Text
-            ccc(x - 1) = ボス名(6)
+            ボス順(x - 1) = ボス名(6)
             x = Label8.Text
-            ccc(x - 1) = ボス名(7)
+            ボス順(x - 1) = ボス名(7)
 
             '矢印付き
-            s = ccc(0)
+            s = ボス順(0)
             For i = 1 To 7
-                s = s & ">" & ccc(i)
+                s = s & ">" & ボス順(i)
             Next
             CL1 = s
 
             '矢印なし
-            s = ccc(0)
+            s = ボス順(0)
             For i = 1 To 7
-                s = s & ccc(i)
+                s = s & ボス順(i)
             Next
             Cl2 = s
 
@@ -258,28 +258,28 @@ Public Class Form1
 
             'bの配列番号取得
             x = Label1.Text
-            ccc(x - 1) = ボス名(0)
+            ボス順(x - 1) = ボス名(0)
             x = Label2.Text
-            ccc(x - 1) = ボス名(1)
+            ボス順(x - 1) = ボス名(1)
             x = Label3.Text
-            ccc(x - 1) = ボス名(2)
+            ボス順(x - 1) = ボス名(2)
             x = Label4.Text
-            ccc(x - 1) = ボス名(3)
+            ボス順(x - 1) = ボス名(3)
             x = Label5.Text
-            ccc(x - 1) = ボス名(4)
+            ボス順(x - 1) = ボス名(4)
             x = Label6.Text
-            ccc(x - 1) = ボス名(5)
+            ボス順(x - 1) = ボス名(5)
 
             '矢印付き
-            s = ccc(0)
+            s = ボス順(0)
             For i = 1 To 5
-                s = s & ">" & ccc(i)
+                s = s & ">" & ボス順(i)
             Next
             CL1 = s
             '矢印なし
-            s = ccc(0)
+            s = ボス順(0)
             For i = 1 To 5
-                s = s & ccc(i)
+                s = s & ボス順(i)
             Next
             Cl2 = s
 
