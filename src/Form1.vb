@@ -117,9 +117,9 @@ Public Class Form1
 
         ' These are eight slots in play order; the six-stage branch fills only slots 0 to 5.
         Dim ボス順(7) As String
-        Dim hito_flg As Byte
+        Dim game_flg As Byte
 
-        hito_flg = ComboBox1.SelectedIndex
+        game_flg = ComboBox1.SelectedIndex
 
         '乱数発生　開始
         Dim s As String = System.DateTime.Now.Second & System.DateTime.Now.Millisecond
@@ -128,7 +128,7 @@ Public Class Form1
         Dim r As New System.Random(s)
 
         'コンボボックス選択により　抽選　分岐
-        If hito_flg <> 0 And hito_flg <> 9 Then
+        If game_flg <> 0 And game_flg <> 9 Then
             '############################################　boss2  2,3,4,5,6,7,8　　基本　これが前提
             x = r.Next(0, 8)
             Label1.Text = 抽選num1(x)
@@ -209,7 +209,7 @@ Public Class Form1
 
             ' Game index 1 shows the route without arrows; the other eight-stage games show it
             ' with arrows.
-            If hito_flg = 1 Then   ' 2nd 2ボス始動用は矢印なし
+            If game_flg = 1 Then   ' 2nd 2ボス始動用は矢印なし
                 TextBox1.Text = Cl2
                 Clipboard.SetDataObject(Cl2, True)    'クリップボードにのこる書き込み
             Else
@@ -284,7 +284,7 @@ Public Class Form1
             Cl2 = s
 
             ' In this branch only game index 0 shows the route without arrows.
-            If hito_flg = 0 Then   ' 2nd 2ボス始動用は矢印なし
+            If game_flg = 0 Then   ' 2nd 2ボス始動用は矢印なし
                 TextBox1.Text = Cl2
                 Clipboard.SetDataObject(Cl2, True)    'クリップボードにのこる書き込み
             Else
@@ -299,12 +299,12 @@ Public Class Form1
         ' lands just after the first character of the match. Likewise x+1 and x+2 place the note
         ' after a two- or three-letter name. For example, in "C>G>E" InStr finds "E" at 5, and
         ' Insert(5) yields "C>G>E(M)".
-        If hito_flg = 0 Then
+        If game_flg = 0 Then
             '１ボス
             x = InStr(CL1, "E")
             s = CL1.Insert(x, "(M)")
 
-        ElseIf hito_flg = 1 Then
+        ElseIf game_flg = 1 Then
             '2ボス
             x = InStr(CL1, "A")
             s = CL1.Insert(x, "(2)")  ' ラッシュ
@@ -315,14 +315,14 @@ Public Class Form1
             x = InStr(s, "F")
             s = s.Insert(x, "(3)")  '20181120 ビートの名称がジェミニ固有名詞から(3)に変更されていたことをさらに変更
 
-        ElseIf hito_flg = 2 Then
+        ElseIf game_flg = 2 Then
             '3ボス
             x = InStr(CL1, "NE")
             s = CL1.Insert(x + 1, "(RJ)")
             x = InStr(s, "SH") '20181120 SPが先にヒットするから対応
             s = s.Insert(x + 1, "(RM)")
 
-        ElseIf hito_flg = 3 Then
+        ElseIf game_flg = 3 Then
             '4ボス
             x = InStr(CL1, "DI")
             s = CL1.Insert(x + 1, "(ワ)")
@@ -333,21 +333,21 @@ Public Class Form1
             x = InStr(s, "DR")
             s = s.Insert(x + 1, "(RJ)")
 
-        ElseIf hito_flg = 4 Then
+        ElseIf game_flg = 4 Then
             '5ボス
             x = InStr(CL1, "STA")
             s = CL1.Insert(x + 2, "(矢)")
             x = InStr(s, "GY")
             s = s.Insert(x + 1, "(RJ)")
 
-        ElseIf hito_flg = 5 Then
+        ElseIf game_flg = 5 Then
             '6ボス
             x = InStr(CL1, "FL")
             s = CL1.Insert(x + 1, "(PW)")
             x = InStr(s, "PL")
             s = s.Insert(x + 1, "(JT)")
 
-        ElseIf hito_flg = 6 Then
+        ElseIf game_flg = 6 Then
             '7 矢印第一　固定
             'JUが先に判定されない処理
             x = InStr(CL1, "CL")
@@ -362,17 +362,17 @@ Public Class Form1
                 s = CL1
             End If
 
-        ElseIf hito_flg = 7 Then
+        ElseIf game_flg = 7 Then
             '8
             'ロックマンドリル（RJ)
             s = CL1.Insert(14, "(RJ)")
 
-        ElseIf hito_flg = 8 Then
+        ElseIf game_flg = 8 Then
             '9
             'ジャベリン(RJ)
             s = CL1.Insert(11, "(RJ)")
 
-        ElseIf hito_flg = 9 Then
+        ElseIf game_flg = 9 Then
             '10
             s = ""
         End If
@@ -382,7 +382,7 @@ Public Class Form1
 
         ' Indices 0 and 1 showed the arrowless route, so Button3 offers the arrowed one next.
         ' Setting flg1 True makes its next press copy CL1.
-        If hito_flg <= 1 Then   ' 1or2  boss1or2は　０or1
+        If game_flg <= 1 Then   ' 1or2  boss1or2は　０or1
             '矢印あり
             Button3.Text = "矢印ありコピー"
             flg1 = True
@@ -394,7 +394,7 @@ Public Class Form1
 
         s = "クリップボードにコピーしました"
         ' Game index 6 repeats the same fixed text shown when that game is selected.
-        If hito_flg = 6 Then
+        If game_flg = 6 Then
             s = s & vbLf & "8735-2517-5482-8362"
         End If
 
